@@ -2,6 +2,9 @@ Imports System.IO
 
 Public Class frmMain
 
+    ' Starts the total row that addItem adds after each drop; no dropped path starts so.
+    Private Const totalRow As String = "     Total "
+
     'Drag Enter event
     Private Sub lstFiles_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lstFiles.DragEnter
 
@@ -98,13 +101,16 @@ Public Class frmMain
         'i = counts total files
         Dim i As Short
 
-        ' Every row is listed again on each drop. Under On Error Resume Next, a failing statement
-        ' is skipped and the loop goes on.
+        ' Every file row is listed again on each drop; the total rows of earlier drops are skipped.
+        ' Under On Error Resume Next, a failing statement is skipped and the loop goes on.
         For c As Integer = 0 To lstFiles.Items.Count - 1
             Dim fileName As String = lstFiles.Items(c).Text
-            Dim fileExt As String = Path.GetExtension(lstFiles.Items(c).Text.ToLower()).Remove(0, 1)
+            If fileName.StartsWith(totalRow) Then Continue For
+            ' A file without an extension gets "", which matches no table.
+            Dim fileExt As String = Path.GetExtension(lstFiles.Items(c).Text.ToLower()).TrimStart("."c)
 
-            Dim nodexString As String = "/list/table[ext = '" & fileExt & "']/info"
+            ' concat() keeps an apostrophe in the extension from ending the XPath string.
+            Dim nodexString As String = "/list/table[ext = concat('" & fileExt.Replace("'", "', ""'"", '") & "', '')]/info"
             Dim nodes As Xml.XmlNodeList = doc.SelectNodes(nodexString)
 
             rtbLog.SelectionFont = New Font("Tahoma", 10.0F, FontStyle.Bold)
@@ -122,7 +128,7 @@ Public Class frmMain
         Next c
 
         'Add the no-of-files segment
-        Dim item As ListViewItem = lstFiles.Items.Add("     Total " & i & " file(s).")
+        Dim item As ListViewItem = lstFiles.Items.Add(totalRow & i & " file(s).")
 
         If (totalFileSize > 1024) Then
             ' Rounded up: 3000 KB gives 2.93, shown as 3 Mb.
@@ -148,9 +154,10 @@ Public Class frmMain
     End Sub
     Private Sub cmsHideFile_Click() Handles cmsHideFile.Click
         Try
-            ' The last row is the total line added by addItem, not a file path, so it is skipped.
+            ' The total rows added by addItem are no file paths, so they are skipped.
             ' A failure on one file stops the files after it.
             For i As Integer = 0 To (lstFiles.Items.Count - 2)
+                If lstFiles.Items(i).Text.StartsWith(totalRow) Then Continue For
                 System.IO.File.SetAttributes((lstFiles.Items(i).Text), System.IO.FileAttributes.Hidden)
             Next
         Catch ex As Exception
@@ -161,6 +168,7 @@ Public Class frmMain
     Private Sub cmsSysHideFile_Click() Handles cmsSysHideFile.Click
         Try
             For i As Integer = 0 To (lstFiles.Items.Count - 2)
+                If lstFiles.Items(i).Text.StartsWith(totalRow) Then Continue For
                 System.IO.File.SetAttributes((lstFiles.Items(i).Text), (System.IO.FileAttributes.Hidden Or System.IO.FileAttributes.System))
             Next
         Catch ex As Exception
@@ -171,6 +179,7 @@ Public Class frmMain
     Private Sub cmsNormalFile_Click() Handles cmsNormalFile.Click
         Try
             For i As Integer = 0 To (lstFiles.Items.Count - 2)
+                If lstFiles.Items(i).Text.StartsWith(totalRow) Then Continue For
                 ' SetAttributes replaces every attribute, so this also clears read-only; Hidden
                 ' alone does the same in the handlers above.
                 System.IO.File.SetAttributes((lstFiles.Items(i).Text), System.IO.FileAttributes.Normal)

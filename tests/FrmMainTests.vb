@@ -63,19 +63,29 @@ Public Class FrmMainTests
     <Fact>
     Public Sub DropListsEachFileWithSizeTotalAndDatabaseLines()
         Dim known As String = NewFile("a.TXT", 2000)
+        Dim noExt As String = NewFile("d", 10)
         Dim unknown As String = NewFile("b.zzz", 100)
         Dim big As String = NewFile("c.zip", 1200000)
         Directory.CreateDirectory(Path.Combine(dir, "folder.txt"))
 
-        Drop(known, Path.Combine(dir, "folder.txt"), unknown, big)
+        Drop(known, noExt, Path.Combine(dir, "folder.txt"), unknown, big)
 
         Dim rows = List.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text & "|" & r.SubItems(1).Text)
-        Assert.Equal({known & "|2 Kb", unknown & "|0 Kb", big & "|1 Mb", "     Total 3 file(s).|2 Mb [Rounded up]"}, rows)
+        Assert.Equal({known & "|2 Kb", noExt & "|0 Kb", unknown & "|0 Kb", big & "|1 Mb", "     Total 4 file(s).|2 Mb [Rounded up]"}, rows)
         Dim nl As String = vbNewLine
         Assert.StartsWith(known & nl & "Plain text file." & nl & "Opens in any text editor." & nl & nl &
+                          noExt & nl & nl &
                           unknown & nl & nl &
                           big & nl & "ZIP compressed archive." & nl & nl &
                           "Processing completed in ", Log.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SecondDropListsAndCountsOnlyFiles()
+        Drop(NewFile("a.txt", 10))
+        Drop(NewFile("b.zzz", 10))
+        Assert.Equal("     Total 2 file(s).", List.Items(3).Text)
+        Assert.DoesNotContain("Total", Log.Text)
     End Sub
 
     <Fact>
@@ -96,9 +106,10 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
-    Public Sub VisibilityItemsSetEveryListedFileAndSkipTheTotalRow()
+    Public Sub VisibilityItemsSetEveryListedFileAndSkipTheTotalRows()
         Dim files As String() = {NewFile("a.txt", 10), NewFile("b.txt", 10)}
-        Drop(files)
+        Drop(files(0))
+        Drop(files(1))
         For Each item As String In {"cmsHideFile", "cmsSysHideFile", "cmsNormalFile"}
             For Each f As String In files
                 File.SetAttributes(f, FileAttributes.ReadOnly)
