@@ -27,7 +27,7 @@ Public Class frmMain
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
             Dim startTime As Date = Date.Now
-            Dim start_1 As ULong = startTime.Ticks
+            Dim startTicks As ULong = startTime.Ticks
             ' Sums whole KB per file, before any Mb conversion.
             Dim totalFileSize As Long = 0
 
@@ -78,9 +78,9 @@ Public Class frmMain
             ''Here i write the info on the TextBox
             addItem(totalFileSize)
             Dim finishTime As Date = Date.Now
-            Dim end_1 As ULong = finishTime.Ticks
+            Dim finishTicks As ULong = finishTime.Ticks
             ' Appended after addItem because addItem clears the log first.
-            rtbLog.AppendText("Processing completed in " & TimeSpan.FromTicks(end_1 - start_1).TotalSeconds & " seconds [excluding drawing time].")
+            rtbLog.AppendText("Processing completed in " & TimeSpan.FromTicks(finishTicks - startTicks).TotalSeconds & " seconds [excluding drawing time].")
         End If
 
     End Sub
