@@ -42,9 +42,6 @@ Public Class frmMain
 
                     Dim myNewItem As ListViewItem
 
-                    'Get file extension
-                    Dim ext As String = My.Computer.FileSystem.GetFileInfo(filePath).Extension
-
                     'Get file size
                     Dim fileSize As Long = My.Computer.FileSystem.GetFileInfo(filePath).Length
                     ' Dividing gives a Double that is stored back in a Long, so sizes are whole
