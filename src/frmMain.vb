@@ -107,8 +107,8 @@ Public Class frmMain
             Dim fileExt As String = Path.GetExtension(lstFiles.Items(c).Text.ToLower()).TrimStart("."c)
 
             ' concat() keeps an apostrophe in the extension from ending the XPath string.
-            Dim nodexString As String = "/list/table[ext = concat('" & fileExt.Replace("'", "', ""'"", '") & "', '')]/info"
-            Dim nodes As Xml.XmlNodeList = doc.SelectNodes(nodexString)
+            Dim xpathQuery As String = "/list/table[ext = concat('" & fileExt.Replace("'", "', ""'"", '") & "', '')]/info"
+            Dim nodes As Xml.XmlNodeList = doc.SelectNodes(xpathQuery)
 
             rtbLog.SelectionFont = New Font("Tahoma", 10.0F, FontStyle.Bold)
             rtbLog.AppendText(fileName & vbNewLine)
